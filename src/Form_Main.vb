@@ -461,14 +461,14 @@ Public Class Form_Main
         Dim CSV_header As String
 
         If Button_Save_Data.Text.StartsWith("Start") Then
+            ' An empty path opens the file dialog first; FileOk sets Disp_CSV_File.Text before the
+            ' file is opened. The timer ticks on during the dialog: the button says Saving only after it.
+            If Disp_CSV_File.Text = "" Then Disp_CSV_File_Clicked(sender, e)
             Button_Save_Data.Text = "Saving.... CLICK to stop"
             Button_Save_Data.BackColor = Drawing.Color.Purple
             Disp_CSV_File.Enabled = False
 
 
-            ' An empty path opens the file dialog first; FileOk sets Disp_CSV_File.Text before the
-            ' file is opened.
-            If Disp_CSV_File.Text = "" Then Disp_CSV_File_Clicked(sender, e)
             ' Opened in append mode, so each start adds another banner and header to the same
             ' file.
             CSV_file = My.Computer.FileSystem.OpenTextFileWriter(Disp_CSV_File.Text, True)

@@ -9,7 +9,7 @@ Public Class FormMainTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not Form.IsDisposed Then CloseAnswered(Form)
+        If Form IsNot Nothing AndAlso Not Form.IsDisposed Then CloseAnswered(Form)
         WaitFor(Function() True)
     End Sub
 

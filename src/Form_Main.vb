@@ -394,6 +394,8 @@ Public Class Form_Main
 
         ' Orderly closing of hardware (typically closes network connection) - very cruicial
         myTagger.Close()
+        ' A log still open is closed, so its buffered rows reach the file.
+        If Button_Save_Data.Text.StartsWith("Saving") Then CSV_file.Close()
         'Saving Data init
         For jj = 1 To No_channels
             'Thresholds

@@ -144,6 +144,14 @@ Public Class FormMainTests
         WaitFor(Function() Form.Disp_actual_time.Text <> "" AndAlso IO.File.Exists(second))
         Use(Form.Button_Save_Data)
         Assert.Equal(2, IO.File.ReadAllLines(second).Length)
+
+        Form.Disp_actual_time.Text = ""
+        Use(Form.Button_Save_Data)
+        WaitFor(Function() Form.Disp_actual_time.Text <> "")
+        CloseAnswered(Form)
+        lines = IO.File.ReadAllLines(second)
+        Assert.InRange(lines.Length, 5, 1000)
+        Assert.Equal(header.Length, lines.Last().Split(","c).Length)
     End Sub
 
     <Fact>

@@ -399,19 +399,19 @@ Public Class Form_Main
         'Saving Data init
         For jj = 1 To No_channels
             'Thresholds
-            If My.Settings.Setting_Thresh.Count >= No_channels Then
+            If My.Settings.Setting_Thresh.Count >= jj Then
                 My.Settings.Setting_Thresh.Item(jj - 1) = Ch_Thresh(jj).ToString
             Else
                 My.Settings.Setting_Thresh.Add(Ch_Thresh(jj).ToString)
             End If
             'Delays
-            If My.Settings.Setting_Delay.Count >= No_channels Then
+            If My.Settings.Setting_Delay.Count >= jj Then
                 My.Settings.Setting_Delay.Item(jj - 1) = Ch_Delay(jj).ToString
             Else
                 My.Settings.Setting_Delay.Add(Ch_Delay(jj).ToString)
             End If
             'Polarities
-            If My.Settings.Setting_Polarity.Count >= No_channels Then
+            If My.Settings.Setting_Polarity.Count >= jj Then
                 My.Settings.Setting_Polarity.Item(jj - 1) = Ch_Edge(jj).ToString
             Else
                 My.Settings.Setting_Polarity.Add(Ch_Edge(jj).ToString)

@@ -169,7 +169,7 @@ Public Class Form_Main
     ''' One handler for all 16 pattern buttons; generate_pattern takes the channel from the button
     ''' name.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button9.Click, Button8.Click, Button7.Click, Button6.Click, Button5.Click, Button4.Click, Button3.Click, Button2.Click, Button1.Click
+    Private Sub Pattern_Buttons_Click(sender As Object, e As EventArgs) Handles Button16.Click, Button15.Click, Button14.Click, Button13.Click, Button12.Click, Button11.Click, Button10.Click, Button9.Click, Button8.Click, Button7.Click, Button6.Click, Button5.Click, Button4.Click, Button3.Click, Button2.Click, Button1.Click
         generate_pattern(sender)
     End Sub
 
@@ -177,13 +177,13 @@ Public Class Form_Main
         Dim mywindow As Integer
         If Timer1.Enabled = True Then
             ' Calculate the formatted window
-            mywindow = CInt(Int(Math.Floor(System.Convert.ToDouble(Num_Coinc_win.Value) * 0.000000001 / Resolution)))
+            mywindow = CInt(Math.Floor(System.Convert.ToDouble(Num_Coinc_win.Value) * 0.000000001 / Resolution))
             mylogic.SetWindowWidth(mywindow)
         End If
 
     End Sub
 
-    Private Sub NumericUpDown2_ValueChanged(sender As Object, e As EventArgs) Handles Num_count_time.ValueChanged
+    Private Sub Num_count_time_ValueChanged(sender As Object, e As EventArgs) Handles Num_count_time.ValueChanged
         ' Seconds to milliseconds: 0.1 s gives 100 ms and 10000 s gives 10,000,000 ms, which stays
         ' within Int32.
         Timer1.Interval = System.Convert.ToInt32(Math.Floor(Num_count_time.Value * 1000))
@@ -243,7 +243,7 @@ Public Class Form_Main
 
     End Sub
 
-    Private Sub Disp_Patterns_TextChanged(sender As Object, e As MouseEventArgs) Handles Disp_Pattern_RTF.MouseClick
+    Private Sub Disp_Pattern_RTF_Clicked(sender As Object, e As MouseEventArgs) Handles Disp_Pattern_RTF.MouseClick
         Dim caretIndex As Integer
         Dim kk As Integer
         caretIndex = Disp_Pattern_RTF.GetCharIndexFromPosition(e.Location)
@@ -270,7 +270,7 @@ Public Class Form_Main
     ''' Runs on Shown, not Load. It opens the tagger, switches to logic mode, then pushes the saved
     ''' settings to the hardware before the timer starts.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub Form_Main_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Dim ChannelDelay As Integer
         Dim jj As Integer
 
@@ -356,7 +356,7 @@ Public Class Form_Main
             Next
         End If
         ' Mahe sure that the window is setup correctly (after any updates to control software)
-        mylogic.SetWindowWidth(CInt(Int(Math.Floor(System.Convert.ToDouble(Num_Coinc_win.Value) * 0.000000001 / Resolution))))
+        mylogic.SetWindowWidth(CInt(Math.Floor(System.Convert.ToDouble(Num_Coinc_win.Value) * 0.000000001 / Resolution)))
         'Read logic a few times and start timer to start it all off
         mylogic.ReadLogic()
         System.Threading.Thread.Sleep(100)
@@ -387,7 +387,7 @@ Public Class Form_Main
         End If
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form_Main_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         'saving variables on closing program
         Dim jj As Integer
         MsgBox("Thanks for using the counter. Bye")
